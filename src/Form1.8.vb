@@ -297,35 +297,35 @@ L2:
 		End If
 		' Only all-lower or all-upper extensions match. Mixed case such as "Jpg" falls to the Else
 		' branch.
-		If Right(TextBox2.Text, 3) = "jpg" Or Right(TextBox2.Text, 3) = "JPG" Then
+		If Strings.Right(TextBox2.Text, 3) = "jpg" Or Strings.Right(TextBox2.Text, 3) = "JPG" Then
 			Label18.Text = "jpg-kuva"
-		ElseIf Right(TextBox2.Text, 3) = "gif" Or Right(TextBox2.Text, 3) = "GIF" Then
+		ElseIf Strings.Right(TextBox2.Text, 3) = "gif" Or Strings.Right(TextBox2.Text, 3) = "GIF" Then
 			Label18.Text = "gif-kuva"
-		ElseIf Right(TextBox2.Text, 3) = "bmp" Or Right(TextBox2.Text, 3) = "BMP" Then
+		ElseIf Strings.Right(TextBox2.Text, 3) = "bmp" Or Strings.Right(TextBox2.Text, 3) = "BMP" Then
 			Label18.Text = "bmp-kuva"
-		ElseIf Right(TextBox2.Text, 3) = "wmf" Or Right(TextBox2.Text, 3) = "WMF" Then
+		ElseIf Strings.Right(TextBox2.Text, 3) = "wmf" Or Strings.Right(TextBox2.Text, 3) = "WMF" Then
 			Label18.Text = "wmf-kuva"
-		ElseIf Right(TextBox2.Text, 3) = "png" Or Right(TextBox2.Text, 3) = "PNG" Then
+		ElseIf Strings.Right(TextBox2.Text, 3) = "png" Or Strings.Right(TextBox2.Text, 3) = "PNG" Then
 			Label18.Text = "png-kuva"
-		ElseIf Right(TextBox2.Text, 3) = "pdf" Or Right(TextBox2.Text, 3) = "PDF" Then
+		ElseIf Strings.Right(TextBox2.Text, 3) = "pdf" Or Strings.Right(TextBox2.Text, 3) = "PDF" Then
 			Label18.Text = "pdf-tiedosto"
 			GoTo a
-		ElseIf Right(TextBox2.Text, 3) = "doc" Or Right(TextBox2.Text, 3) = "DOC" Then
+		ElseIf Strings.Right(TextBox2.Text, 3) = "doc" Or Strings.Right(TextBox2.Text, 3) = "DOC" Then
 			Label18.Text = "Word-asiakirja"
 			GoTo a
-		ElseIf Right(TextBox2.Text, 3) = "xls" Or Right(TextBox2.Text, 3) = "XLS" Then
+		ElseIf Strings.Right(TextBox2.Text, 3) = "xls" Or Strings.Right(TextBox2.Text, 3) = "XLS" Then
 			Label18.Text = "Excel-taulukko"
 			GoTo a
-		ElseIf Right(TextBox2.Text, 3) = "wma" Or Right(TextBox2.Text, 3) = "WMA" Then
+		ElseIf Strings.Right(TextBox2.Text, 3) = "wma" Or Strings.Right(TextBox2.Text, 3) = "WMA" Then
 			Label18.Text = "wma-äänitiedosto"
 			GoTo a
-		ElseIf Right(TextBox2.Text, 3) = "mp3" Or Right(TextBox2.Text, 3) = "MP3" Then
+		ElseIf Strings.Right(TextBox2.Text, 3) = "mp3" Or Strings.Right(TextBox2.Text, 3) = "MP3" Then
 			Label18.Text = "mp3-äänitiedosto"
 			GoTo a
-		ElseIf Right(TextBox2.Text, 3) = "wav" Or Right(TextBox2.Text, 3) = "WAV" Then
+		ElseIf Strings.Right(TextBox2.Text, 3) = "wav" Or Strings.Right(TextBox2.Text, 3) = "WAV" Then
 			Label18.Text = "wav-äänitiedosto"
 			GoTo a
-		ElseIf Left(TextBox2.Text, 3) = "www" Or Left(TextBox2.Text, 3) = "WWW" Then
+		ElseIf Strings.Left(TextBox2.Text, 3) = "www" Or Strings.Left(TextBox2.Text, 3) = "WWW" Then
 			Label18.Text = "nettiosoite"
 			GoTo a
 		Else
