@@ -97,6 +97,7 @@ Partial Public Class Form1
                 ' A failed write, such as an empty first line or a search word already in use (as
                 ' the message says), jumps to ERR. The form then stays open. After a successful
                 ' write, End stops the program at once.
+                BindingContext(Asiat1, "Personal").EndCurrentEdit()
                 OleDbDataAdapter1.Update(Asiat1)
                 End
 ERR:            MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", 0, "Tietokenttävirhe")
@@ -313,6 +314,7 @@ alusta:
                 BindingContext(Asiat1, "Personal").Count - 1
                 BindingContext(Asiat1, "Personal").Position = _
                 BindingContext(Asiat1, "Personal").Count + 1
+                BindingContext(Asiat1, "Personal").EndCurrentEdit()
                 OleDbDataAdapter1.Update(Asiat1)
                 End
 ERR:            MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", 0, "Tietokenttävirhe")

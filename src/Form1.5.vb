@@ -414,6 +414,7 @@ Mikään:
         ' jumps to Mikään.
         BindingContext(Asiat1, "Personal").Position = BindingContext(Asiat1, "Personal").Count - 1
         BindingContext(Asiat1, "Personal").Position = BindingContext(Asiat1, "Personal").Count + 1
+        BindingContext(Asiat1, "Personal").EndCurrentEdit()
         OleDbDataAdapter1.Update(Asiat1)
 
         ' Returns to the record that was current when Save was pressed, so saving does not move

@@ -10,8 +10,8 @@ Partial Public Class Form1
 			' The first entry with matching text wins, so of two items with the same text only the
 			' earlier one can be reached from this list.
 			If ListBox3.Text = kohtabox3(0, i) Then
-				Label15.Text = BindingContext(Asiat1, "Personal").Position + 1
 				BindingContext(Asiat1, "Personal").Position = kohtabox3(1, i)
+				Label15.Text = BindingContext(Asiat1, "Personal").Position + 1
 				Exit For
 			End If
 		Next
@@ -131,8 +131,8 @@ Partial Public Class Form1
 		Dim i As Integer
 		For i = 0 To paikkabox2
 			If ListBox2.Text = kohtabox2(0, i) Then
-				Label15.Text = BindingContext(Asiat1, "Personal").Position + 1
 				BindingContext(Asiat1, "Personal").Position = kohtabox2(1, i)
+				Label15.Text = BindingContext(Asiat1, "Personal").Position + 1
 				Exit For
 			End If
 		Next
@@ -173,6 +173,7 @@ Partial Public Class Form1
 		' before Update. Count + 1 lies past the end.
 		BindingContext(Asiat1, "Personal").Position = BindingContext(Asiat1, "Personal").Count - 1
 		BindingContext(Asiat1, "Personal").Position = BindingContext(Asiat1, "Personal").Count + 1
+		BindingContext(Asiat1, "Personal").EndCurrentEdit()
 		OleDbDataAdapter1.Update(Asiat1)
 		BindingContext(Asiat1, "Personal").Position = paikka8
 
