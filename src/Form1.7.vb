@@ -801,15 +801,15 @@ Onsiella:
                     ' is skipped. With no entries, the listing loop below runs no times. For
                     ' example, 7 entries give last index 6 and gaps 3 then 1. paikkalask2 and
                     ' uusikohta are Short, so index values must stay within 32767.
-                    paikkalask2 = maara \ 2
+                    paikkalask2 = (maara + 1) \ 2
 
                     Do While paikkalask2 > 0
 
-                        ' Shell sort by name with halving gaps. hakukohta stops at maara - 1, so
+                        ' Shell sort by name with halving gaps. hakukohta stops at maara, so
                         ' uusikohta + paikkalask2 never exceeds maara.
-                        For hakukohta = paikkalask2 To maara - 1
+                        For hakukohta = paikkalask2 To maara
 
-                            For uusikohta = hakukohta - paikkalask2 + 1 To 1 Step -paikkalask2
+                            For uusikohta = hakukohta - paikkalask2 To 0 Step -paikkalask2
                                 ' This string comparison follows the Option Compare setting of the
                                 ' file.
                                 If kohtabox2(0, uusikohta) <= kohtabox2(0, uusikohta + paikkalask2) Then
@@ -957,13 +957,13 @@ Onsiella:
 
                     ' Same sort as in the branch above, over the entries that matched the search
                     ' word.
-                    paikkalask2 = maara \ 2
+                    paikkalask2 = (maara + 1) \ 2
 
                     Do While paikkalask2 > 0
 
-                        For hakukohta = paikkalask2 To maara - 1
+                        For hakukohta = paikkalask2 To maara
 
-                            For uusikohta = hakukohta - paikkalask2 + 1 To 1 Step -paikkalask2
+                            For uusikohta = hakukohta - paikkalask2 To 0 Step -paikkalask2
                                 If kohtabox2(0, uusikohta) <= kohtabox2(0, uusikohta + paikkalask2) Then
                                     Exit For
                                 End If

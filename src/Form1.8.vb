@@ -73,18 +73,17 @@ Partial Public Class Form1
 		' maara now equals the last filled index. Example: 5 items fill entries 0..4 and give
 		' maara = 4, so the sort gaps are 2, then 1.
 		maara = maara - 1
-		kohtabox1 = maara \ 2
-		' Shell sort over entries 1..maara only. The inner loop never goes below index 1, so entry
-		' 0 (the item at position 0) is neither sorted nor added to ListBox3.
+		kohtabox1 = (maara + 1) \ 2
+		' Shell sort over entries 0..maara, all of which are added to ListBox3.
 		Do While kohtabox1 > 0
-			For i = kohtabox1 To maara - 1
-				maara3 = i - kohtabox1 + 1
+			For i = kohtabox1 To maara
+				maara3 = i - kohtabox1
 				Dim maara6 As Short
-				maara6 = i - kohtabox1 + 1
+				maara6 = i - kohtabox1
 				' This local Short hides the class array kohtabox2 that the ListBox1 and ListBox2
 				' handlers use.
 				Dim kohtabox2 As Short
-				For kohtabox2 = maara6 To 1 Step -kohtabox1
+				For kohtabox2 = maara6 To 0 Step -kohtabox1
 					' Stop once this pair is in order, because the earlier entries at this gap are
 					' already sorted.
 					If kohtabox3(0, kohtabox2) <= kohtabox3(0, kohtabox2 + kohtabox1) Then Exit For
@@ -98,7 +97,7 @@ Partial Public Class Form1
 			Next
 			kohtabox1 = kohtabox1 \ 2
 		Loop
-		For maara_x = 1 To maara
+		For maara_x = 0 To maara
 			ListBox3.Items.Add(kohtabox3(0, maara_x))
 		Next
 
@@ -167,10 +166,13 @@ Partial Public Class Form1
 		If TextBox8.Text = "" Then
 			TextBox8.Text = " "
 		End If
+		' TextBox8 is hidden, and Mono writes no hidden control back to its row, so the path is put
+		' into the first row here.
+		BindingContext(Asiat1, "Personal").Current("Kuva") = TextBox8.Text
 
 		On Error GoTo L1
-		' Changing Position ends the current edit, which pushes TextBox8's path into the row
-		' before Update. Count + 1 lies past the end.
+		' Changing Position and ending the edit commit the path in the row before Update. Count + 1
+		' lies past the end.
 		BindingContext(Asiat1, "Personal").Position = BindingContext(Asiat1, "Personal").Count - 1
 		BindingContext(Asiat1, "Personal").Position = BindingContext(Asiat1, "Personal").Count + 1
 		BindingContext(Asiat1, "Personal").EndCurrentEdit()

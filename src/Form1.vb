@@ -358,7 +358,7 @@ Partial Public Class Form1
         '
         'TextBox5
         '
-        Me.TextBox5.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.Asiat1, "Personal.Muistio"))
+        Me.TextBox5.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.Asiat1, "Personal.Muistio", False, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextBox5.Location = New System.Drawing.Point(41, 187)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(400, 160)
@@ -376,7 +376,7 @@ Partial Public Class Form1
         '
         'TextBox1
         '
-        Me.TextBox1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.Asiat1, "Personal.Hakusana"))
+        Me.TextBox1.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.Asiat1, "Personal.Hakusana", False, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextBox1.Location = New System.Drawing.Point(41, 18)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(400, 20)
@@ -400,7 +400,7 @@ Partial Public Class Form1
         '
         'TextBox2
         '
-        Me.TextBox2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.Asiat1, "Personal.Linkki"))
+        Me.TextBox2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.Asiat1, "Personal.Linkki", False, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextBox2.Location = New System.Drawing.Point(41, 54)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(400, 20)
@@ -456,7 +456,7 @@ Partial Public Class Form1
         '
         'TextBox3
         '
-        Me.TextBox3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.Asiat1, "Personal.Rivi2"))
+        Me.TextBox3.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.Asiat1, "Personal.Rivi2", False, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextBox3.Location = New System.Drawing.Point(41, 108)
         Me.TextBox3.Name = "TextBox3"
         Me.TextBox3.Size = New System.Drawing.Size(400, 20)
@@ -479,7 +479,7 @@ Partial Public Class Form1
         '
         'TextBox4
         '
-        Me.TextBox4.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.Asiat1, "Personal.Rivi3"))
+        Me.TextBox4.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.Asiat1, "Personal.Rivi3", False, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextBox4.Location = New System.Drawing.Point(41, 144)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(400, 20)
@@ -513,7 +513,7 @@ Partial Public Class Form1
         '
         'TextBox8
         '
-        Me.TextBox8.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.Asiat1, "Personal.Kuva"))
+        Me.TextBox8.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.Asiat1, "Personal.Kuva", False, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.TextBox8.Location = New System.Drawing.Point(447, 186)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Size = New System.Drawing.Size(140, 20)

@@ -102,7 +102,7 @@ Public Module Apu
         Return tulos
     End Function
 
-    Public Function Kuva(ByVal nimi As String) As String
+    Public Function TeeKuva(ByVal nimi As String) As String
         Dim polku As String = Path.Combine(Environment.CurrentDirectory, nimi)
         Dim b As New System.Drawing.Bitmap(40, 30)
         b.SetPixel(5, 5, System.Drawing.Color.Red)
@@ -149,9 +149,11 @@ Public Class Vastaaja
     Private Function Etsi(ByVal c As Control, ByVal teksti As String) As Button
         Dim k As Control
         For Each k In c.Controls
-            If TypeOf k Is ComboBox And Not Tiedosto Is Nothing Then
-                If CType(k, ComboBox).DropDownStyle = ComboBoxStyle.DropDown And k.GetType() Is GetType(ComboBox) Then k.Text = Tiedosto
+            If k.GetType() Is GetType(ComboBox) And Not Tiedosto Is Nothing Then
+                If CType(k, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then k.Text = Tiedosto
             End If
+        Next
+        For Each k In c.Controls
             If TypeOf k Is Button And k.Text.Replace("&", "") = teksti Then Return k
             Dim b As Button = Etsi(k, teksti)
             If Not b Is Nothing Then Return b

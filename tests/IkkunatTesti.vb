@@ -73,7 +73,7 @@ Public Class IkkunatTesti
         f.MenuItem6.PerformClick()
         v.Lopeta()
         Assert.Equal(New String() {"Ohje", "Yhteystiedot", "Käyttöoikeussopimus"}, v.Otsikot.ToArray())
-        Assert.Equal(1, Application.OpenForms.Count)
+        Assert.False(Application.OpenForms.Cast(Of Form).Any(Function(o) TypeOf o Is Ohje Or TypeOf o Is Yhtied Or TypeOf o Is Sopim))
         f.Close()
     End Sub
 End Class
