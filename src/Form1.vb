@@ -695,7 +695,7 @@ Partial Public Class Form1
         Me.GroupBox4.Controls.Add(Me.Button20)
         Me.GroupBox4.Controls.Add(Me.Button21)
         Me.GroupBox4.Controls.Add(Me.Button22)
-        Me.GroupBox4.Location = New System.Drawing.Point(36, 486)
+        Me.GroupBox4.Location = New System.Drawing.Point(36, 690)
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(556, 52)
         Me.GroupBox4.TabIndex = 31
@@ -1225,7 +1225,7 @@ Partial Public Class Form1
         '
         'Form1
         '
-        Me.ClientSize = New System.Drawing.Size(1016, 690)
+        Me.ClientSize = New System.Drawing.Size(1016, 750)
         Me.Controls.Add(Me.TextBox7)
         Me.Controls.Add(Me.Alkukuvate)
         Me.Controls.Add(Me.PictureBox1)

@@ -171,6 +171,17 @@ Public Class PaaikkunaTesti
         Assert.True(f.TextBox5.Visible And Not f.Alkukuvate.Visible)
         f.ButKuva.PerformClick()
         Assert.True(f.Alkukuvate.Visible And Not f.TextBox5.Visible)
+        ' Linkin kuva ei missään koossa peitä Kuva-ryhmän nappeja, joilla se palautetaan.
+        Kirjoita(f.TextBox2, TeeKuva("kuva.png"))
+        f.ButSiirry.PerformClick()
+        Dim nappi As Button
+        For Each nappi In New Button() {f.Button19, f.Button21, f.Button21}
+            nappi.PerformClick()
+            Assert.False(f.PictureBox1.Bounds.IntersectsWith(f.GroupBox4.Bounds))
+        Next
+        Assert.Equal(New Drawing.Rectangle(10, 38, 1000, 648), f.PictureBox1.Bounds)
+        f.Button22.PerformClick()
+        Assert.Equal(New Drawing.Rectangle(41, 187, 400, 160), f.PictureBox1.Bounds)
         f.Close()
     End Sub
 
