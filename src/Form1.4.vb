@@ -6,9 +6,9 @@ Partial Public Class Form1
 
     Private Sub printGraphic(ByVal sender As Object, _
       ByVal ev As PrintPageEventArgs)
-        ' Scales the whole picture at TextBox2's path to the printable area, always on a single
-        ' page.
-        ev.Graphics.DrawImage(Image.FromFile(TextBox2.Text), ev.Graphics.VisibleClipBounds)
+        ' Scales the whole picture at TextBox2's path to the page's margin bounds, always on a
+        ' single page.
+        ev.Graphics.DrawImage(Image.FromFile(TextBox2.Text), ev.MarginBounds)
         ev.HasMorePages = False
     End Sub
 #Region " Shell Sort "

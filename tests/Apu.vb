@@ -72,9 +72,10 @@ Public Module Apu
     End Sub
 
     ''' <summary>
-    ''' Odottaa kirjoittimen (cups-pdf) tekemää uutta PDF-tiedostoa ja palauttaa sen tekstin.
+    ''' Odottaa kirjoittimen (cups-pdf) tekemää uutta PDF-tiedostoa ja palauttaa sen tekstin tai,
+    ''' kun kuvat on tosi, pdfimages -list -luettelon sen kuvista.
     ''' </summary>
-    Public Function Tuloste(ByVal alku As DateTime) As String
+    Public Function Tuloste(ByVal alku As DateTime, Optional ByVal kuvat As Boolean = False) As String
         Dim kansio As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Dim i As Integer
         For i = 1 To 60
@@ -83,6 +84,7 @@ Public Module Apu
                 For Each pdf In Directory.GetFiles(kansio, "*.pdf")
                     If File.GetLastWriteTime(pdf) >= alku.AddSeconds(-1) And New FileInfo(pdf).Length > 0 Then
                         Threading.Thread.Sleep(500)
+                        If kuvat Then Return Ohjelma("pdfimages", """" & pdf & """ -list")
                         Return Ohjelma("pdftotext", """" & pdf & """ -")
                     End If
                 Next

@@ -220,7 +220,10 @@ Public Class PaaikkunaTesti
         Kirjoita(f.TextBox2, TeeKuva("tulostettava.png"))
         Dim alku As DateTime = DateTime.Now
         f.Button15.PerformClick()
-        Assert.NotNull(Tuloste(alku))
+        ' Sivulla on yksi kuva, testikuvan kokoinen (40 x 30).
+        Dim rivit() As String = Tuloste(alku, True).Split(New Char() {Chr(10)}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.Equal(3, rivit.Length)
+        Assert.Equal(New String() {"40", "30"}, rivit(2).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries).Skip(3).Take(2).ToArray())
         f.Close()
     End Sub
 
