@@ -80,7 +80,7 @@ Partial Public Class Form1
                 Dim pit As Int16
                 pit = Len(TextBox2.Text)
                 pit = pit - 1
-                If pituus = 1 And Strings.Left(TextBox2.Text, 1) = "" Then
+                If pituus = 1 And Strings.Left(TextBox2.Text, 1) = " " Then
                     TextBox2.Text = Strings.Right(TextBox2.Text, pit)
                 End If
                 If TextBox2.Text = "" Then
@@ -112,10 +112,10 @@ ERR:            MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäk
 
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 #Region " Kopioi tietokannan, jos sitä ei vielä ole "
-        ' Runs on first start only. The database and its companion file are copied together from
-        ' the working directory into the fixed folder.
+        ' Runs when the database is missing, as on first start. The database and its companion
+        ' file are copied together from the working directory into the fixed folder.
         If Not File.Exists("c:\per-mem1\xxti1.mdb") Then
-            MkDir("c:\per-mem1")
+            If Not Directory.Exists("c:\per-mem1") Then MkDir("c:\per-mem1")
             FileCopy("xxti1.mdb", "c:\per-mem1\xxti1.mdb")
             FileCopy("xxti1.var", "c:\per-mem1\xxti1.var")
         End If
@@ -303,7 +303,7 @@ alusta:
                 Dim pit As Int16
                 pit = Len(TextBox2.Text)
                 pit = pit - 1
-                If pituus = 1 And Strings.Left(TextBox2.Text, 1) = "" Then
+                If pituus = 1 And Strings.Left(TextBox2.Text, 1) = " " Then
                     TextBox2.Text = Strings.Right(TextBox2.Text, pit)
                 End If
                 If TextBox2.Text = "" Then

@@ -18,12 +18,17 @@ l1:     ' Mennään tänne jos tiedostopääte on kuva jpg, gif, bmp ja muut.
         PictureBox1.Visible = True
         Alkukuvate.Visible = False
         TextBox5.Visible = False
-        ' A missing or unreadable picture jumps to l3. PictureBox1 stays visible even then.
+        ' A missing or unreadable picture jumps to l3, which hides PictureBox1 again.
+        Dim vanhakuva As System.Drawing.Image = PictureBox1.Image
         On Error GoTo l3
         PictureBox1.Image = System.Drawing.Image.FromFile(TextBox2.Text)
+        ' The replaced picture is released, so its file is no longer held.
+        If Not vanhakuva Is Nothing Then vanhakuva.Dispose()
         GoTo l7
 l3:
         'Tuli virhe, kuva ei löytynyt kyseisestä kansiosta. Tarkista että polku on kirjoitettu oikein linkkiriville.
+        PictureBox1.Visible = False
+        TextBox5.Visible = True
         MsgBox("Kuvaa ei löytynyt tästä kansiosta, tarkista että polku on kirjoitettu oikein linkkiriville.", 0, "Virhe")
         GoTo l7
 
@@ -48,8 +53,7 @@ l6:
         Button6.Visible = False
         Button20.Visible = False
         Button19.Visible = True
-        ' These buttons follow PictureBox1.Visible, which is true for any picture extension
-        ' whether or not loading worked.
+        ' These buttons follow PictureBox1.Visible, which is true only when a picture loaded.
         If PictureBox1.Visible = True Then
             Button19.Enabled = True
         Else
@@ -117,11 +121,11 @@ l6:
 
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
 
-        ' 0 is Unchecked and 1 is Checked. Checking CheckBox2 also checks CheckBox3, and
-        ' unchecking it clears CheckBox4. Any change clears CheckBox5.
+        ' 0 is Unchecked and 1 is Checked. Checking CheckBox2 also checks CheckBox3 and clears
+        ' CheckBox5, and unchecking it clears CheckBox4.
         If CheckBox2.CheckState = 1 And CheckBox3.CheckState = 0 Then CheckBox3.CheckState = 1
         If CheckBox2.CheckState = 0 Then CheckBox4.CheckState = 0
-        CheckBox5.CheckState = 0
+        If CheckBox2.CheckState = 1 Then CheckBox5.CheckState = 0
         TextBox6.Focus()
 
     End Sub
@@ -132,7 +136,8 @@ l6:
         ' Unchecking CheckBox3 also clears CheckBox2 and CheckBox4, which depend on it.
         If CheckBox2.CheckState = 1 And CheckBox3.CheckState = 0 Then CheckBox2.CheckState = 0
         If CheckBox4.CheckState = 1 And CheckBox3.CheckState = 0 Then CheckBox4.CheckState = 0
-        CheckBox5.CheckState = 0
+        ' Only checking clears CheckBox5, as CheckBox5 itself unchecks this box.
+        If CheckBox3.CheckState = 1 Then CheckBox5.CheckState = 0
         TextBox6.Focus()
 
     End Sub

@@ -342,9 +342,12 @@ L2:
 		' preview and the print button.
 		PictureBox2.Visible = True
 		Button15.Visible = True
-		' A failed load exits via L1 and leaves PictureBox2 and Button15 visible.
+		' A failed load goes to L1, which hides PictureBox2 and Button15 again.
+		Dim vanhakuva As System.Drawing.Image = PictureBox2.Image
 		On Error GoTo L1 'aiheuttaa virheen, jos tiedoston polku tai tunnus sekä kirjaimen koko on muuttunut
 		PictureBox2.Image = System.Drawing.Image.FromFile(TextBox2.Text)
+		' The replaced preview is released, so its file is no longer held.
+		If Not vanhakuva Is Nothing Then vanhakuva.Dispose()
 		Exit Sub
 a:
 		Button15.Visible = False
@@ -355,7 +358,9 @@ a:
 		End If
 
 
-L1:     Exit Sub
+L1:     PictureBox2.Visible = False
+		Button15.Visible = False
+		Exit Sub
 
 	End Sub
 
@@ -422,6 +427,8 @@ L1:
 		'varmistus 25/8/03
 		'lisätty tulostuksen virheen käsittely 30.1.2006
 		Try
+			' Removed first, so each click leaves one handler and the picture is drawn once.
+			RemoveHandler Me.PrintDocument2.PrintPage, AddressOf Me.printGraphic
 			AddHandler Me.PrintDocument2.PrintPage, AddressOf Me.printGraphic
 			Me.PrintDocument2.Print()
 		Catch ex As Exception

@@ -45,6 +45,7 @@ Partial Public Class Form1
       PictureBox1.Height = 160
     ElseIf Alkukuvate.Visible = True Then
       TextBox5.Visible = False
+      Alkukuvate.Location = New System.Drawing.Point(41, 187)
       Alkukuvate.Width = 400
       Alkukuvate.Height = 160
     End If
@@ -127,9 +128,10 @@ Partial Public Class Form1
 
   Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
     Dim Yhteys As New Yhtied
-    ' The contact dialog is modal. The other tools open modeless, and a new window is opened on
-    ' every click.
+    ' The contact dialog is modal and released once closed. The other tools open modeless, and a
+    ' new window is opened on every click.
     Yhteys.ShowDialog()
+    Yhteys.Dispose()
   End Sub
 
   Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click

@@ -63,6 +63,15 @@ Public Class PaaikkunaTesti
         f.ButEtsi.PerformClick()
         Assert.Equal(New Object() {"Appelsiini", "Banaani"}, f.ListBox1.Items.Cast(Of Object).ToArray())
         Assert.Equal("Löytyi 2 Kpl", f.Label11.Text)
+        ' Kolmesta linkillisestä ensimmäinenkin (Omena) lajitellaan, haulla ja ilman.
+        f.Button1.PerformClick()
+        f.Button3.PerformClick()
+        Kirjoita(f.TextBox2, "/bin/ls")
+        f.ButEtsi.PerformClick()
+        Assert.Equal(New Object() {"Appelsiini", "Banaani", "Omena"}, f.ListBox1.Items.Cast(Of Object).ToArray())
+        f.TextBox6.Text = "n"
+        f.ButEtsi.PerformClick()
+        Assert.Equal(New Object() {"Appelsiini", "Banaani", "Omena"}, f.ListBox1.Items.Cast(Of Object).ToArray())
         f.TextBox6.Text = "bin/e"
         f.ButEtsi.PerformClick()
         Assert.Equal(New Object() {"Appelsiini"}, f.ListBox1.Items.Cast(Of Object).ToArray())
@@ -116,11 +125,9 @@ Public Class PaaikkunaTesti
         Assert.False(f.CheckBox2.Checked Or f.CheckBox4.Checked)
         f.CheckBox4.Checked = True
         Assert.True(f.CheckBox2.Checked And f.CheckBox3.Checked)
-        ' CheckBox2:n ja CheckBox3:n tyhjennys tyhjentää myös juuri valitun CheckBox5:n.
         f.CheckBox5.Checked = True
-        Assert.False(f.CheckBox2.Checked Or f.CheckBox3.Checked Or f.CheckBox4.Checked Or f.CheckBox5.Checked)
-        f.CheckBox5.Checked = True
-        Assert.True(f.ListBox1.Visible)
+        Assert.False(f.CheckBox2.Checked Or f.CheckBox3.Checked Or f.CheckBox4.Checked)
+        Assert.True(f.CheckBox5.Checked And f.ListBox1.Visible)
         f.CheckBox2.Checked = True
         Assert.False(f.CheckBox5.Checked)
         Assert.False(f.ListBox1.Visible)
