@@ -113,31 +113,31 @@ l6:
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
 
-        ' 2 is Indeterminate. Any change sets it back, so CheckBox1 always stays indeterminate.
-        CheckBox1.CheckState = 2
+        ' Any change sets it back, so CheckBox1 always stays indeterminate.
+        CheckBox1.CheckState = CheckState.Indeterminate
         TextBox6.Focus()
 
     End Sub
 
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
 
-        ' 0 is Unchecked and 1 is Checked. Checking CheckBox2 also checks CheckBox3 and clears
-        ' CheckBox5, and unchecking it clears CheckBox4.
-        If CheckBox2.CheckState = 1 And CheckBox3.CheckState = 0 Then CheckBox3.CheckState = 1
-        If CheckBox2.CheckState = 0 Then CheckBox4.CheckState = 0
-        If CheckBox2.CheckState = 1 Then CheckBox5.CheckState = 0
+        ' Checking CheckBox2 also checks CheckBox3 and clears CheckBox5, and unchecking it clears
+        ' CheckBox4.
+        If CheckBox2.CheckState = CheckState.Checked And CheckBox3.CheckState = CheckState.Unchecked Then CheckBox3.CheckState = CheckState.Checked
+        If CheckBox2.CheckState = CheckState.Unchecked Then CheckBox4.CheckState = CheckState.Unchecked
+        If CheckBox2.CheckState = CheckState.Checked Then CheckBox5.CheckState = CheckState.Unchecked
         TextBox6.Focus()
 
     End Sub
 
     Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
 
-        If CheckBox3.CheckState = 1 And CheckBox1.CheckState = 0 Then CheckBox1.CheckState = 2
+        If CheckBox3.CheckState = CheckState.Checked And CheckBox1.CheckState = CheckState.Unchecked Then CheckBox1.CheckState = CheckState.Indeterminate
         ' Unchecking CheckBox3 also clears CheckBox2 and CheckBox4, which depend on it.
-        If CheckBox2.CheckState = 1 And CheckBox3.CheckState = 0 Then CheckBox2.CheckState = 0
-        If CheckBox4.CheckState = 1 And CheckBox3.CheckState = 0 Then CheckBox4.CheckState = 0
+        If CheckBox2.CheckState = CheckState.Checked And CheckBox3.CheckState = CheckState.Unchecked Then CheckBox2.CheckState = CheckState.Unchecked
+        If CheckBox4.CheckState = CheckState.Checked And CheckBox3.CheckState = CheckState.Unchecked Then CheckBox4.CheckState = CheckState.Unchecked
         ' Only checking clears CheckBox5, as CheckBox5 itself unchecks this box.
-        If CheckBox3.CheckState = 1 Then CheckBox5.CheckState = 0
+        If CheckBox3.CheckState = CheckState.Checked Then CheckBox5.CheckState = CheckState.Unchecked
         TextBox6.Focus()
 
     End Sub
@@ -145,12 +145,12 @@ l6:
     Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
 
         ' Checking CheckBox4 turns on everything it depends on and clears CheckBox5.
-        If CheckBox4.CheckState = 1 Then
-            CheckBox1.CheckState = 2
-            CheckBox2.CheckState = 1
-            CheckBox3.CheckState = 1
-            CheckBox1.CheckState = 2
-            CheckBox5.CheckState = 0
+        If CheckBox4.CheckState = CheckState.Checked Then
+            CheckBox1.CheckState = CheckState.Indeterminate
+            CheckBox2.CheckState = CheckState.Checked
+            CheckBox3.CheckState = CheckState.Checked
+            CheckBox1.CheckState = CheckState.Indeterminate
+            CheckBox5.CheckState = CheckState.Unchecked
         End If
         TextBox6.Focus()
 
@@ -160,16 +160,16 @@ l6:
 
         ' CheckBox5 excludes CheckBox2 to CheckBox4. ListBox1 is shown only while CheckBox5 is
         ' checked.
-        If CheckBox5.CheckState = 1 Then
-            CheckBox1.CheckState = 2
-            CheckBox2.CheckState = 0
-            CheckBox3.CheckState = 0
-            CheckBox4.CheckState = 0
+        If CheckBox5.CheckState = CheckState.Checked Then
+            CheckBox1.CheckState = CheckState.Indeterminate
+            CheckBox2.CheckState = CheckState.Unchecked
+            CheckBox3.CheckState = CheckState.Unchecked
+            CheckBox4.CheckState = CheckState.Unchecked
         End If
-        If CheckBox5.CheckState = 0 Then
-            CheckBox1.CheckState = 2
+        If CheckBox5.CheckState = CheckState.Unchecked Then
+            CheckBox1.CheckState = CheckState.Indeterminate
         End If
-        If CheckBox5.CheckState = 1 Then
+        If CheckBox5.CheckState = CheckState.Checked Then
             ListBox1.Visible = True
         Else
             ListBox1.Visible = False
@@ -187,9 +187,9 @@ l6:
         ' with a search word prints found links, and a search word alone prints found records from
         ' ListBox2. CheckBox5 unchecked with an empty search matches none of these and falls
         ' through to l0.
-        If CheckBox5.CheckState = 1 And TextBox6.Text = "" Then GoTo l0
-        If CheckBox5.CheckState = 1 And TextBox6.Text <> "" Then GoTo l1
-        If CheckBox5.CheckState = 0 And TextBox6.Text <> "" Then GoTo l2
+        If CheckBox5.CheckState = CheckState.Checked And TextBox6.Text = "" Then GoTo l0
+        If CheckBox5.CheckState = CheckState.Checked And TextBox6.Text <> "" Then GoTo l1
+        If CheckBox5.CheckState = CheckState.Unchecked And TextBox6.Text <> "" Then GoTo l2
 l0:
         ' Items are zero-based, hence i - 1. An empty list prints only the heading and "Yhteensä 0
         ' Kpl".

@@ -57,11 +57,11 @@ Partial Public Class Form1
 
         'Pannaan oletuksena tämä haku päälle jos ei ole yhtään muita on.
 
-        If CheckBox1.CheckState = 0 And CheckBox3.CheckState = 0 And CheckBox2.CheckState = 0 And CheckBox4.CheckState = 0 And CheckBox5.CheckState = 0 Then
+        If CheckBox1.CheckState = CheckState.Unchecked And CheckBox3.CheckState = CheckState.Unchecked And CheckBox2.CheckState = CheckState.Unchecked And CheckBox4.CheckState = CheckState.Unchecked And CheckBox5.CheckState = CheckState.Unchecked Then
 
-            ' With no box ticked, CheckBox1 is set to Indeterminate (2). The name-only search
-            ' requires that state.
-            CheckBox1.CheckState = 2
+            ' With no box ticked, CheckBox1 is set to Indeterminate. The name-only search requires
+            ' that state.
+            CheckBox1.CheckState = CheckState.Indeterminate
 
         End If
 
@@ -69,32 +69,32 @@ Partial Public Class Form1
         ' Modes 1 to 4 need CheckBox1 Indeterminate, with the others Checked in the order 3, 2, 4.
         ' CheckBox3 alone gives mode 2, 3 and 2 give mode 3, and all three give mode 4. Any other
         ' combination leaves hakuvalikko 0, so no Case runs and both lists stay empty.
-        If CheckBox1.CheckState = 2 And CheckBox3.CheckState = 0 And CheckBox2.CheckState = 0 And CheckBox4.CheckState = 0 Then
+        If CheckBox1.CheckState = CheckState.Indeterminate And CheckBox3.CheckState = CheckState.Unchecked And CheckBox2.CheckState = CheckState.Unchecked And CheckBox4.CheckState = CheckState.Unchecked Then
 
             hakuvalikko = 1
 
         End If
 
-        If CheckBox1.CheckState = 2 And CheckBox3.CheckState = 1 And CheckBox2.CheckState = 0 And CheckBox4.CheckState = 0 Then
+        If CheckBox1.CheckState = CheckState.Indeterminate And CheckBox3.CheckState = CheckState.Checked And CheckBox2.CheckState = CheckState.Unchecked And CheckBox4.CheckState = CheckState.Unchecked Then
 
             hakuvalikko = 2
 
         End If
 
-        If CheckBox1.CheckState = 2 And CheckBox3.CheckState = 1 And CheckBox2.CheckState = 1 And CheckBox4.CheckState = 0 Then
+        If CheckBox1.CheckState = CheckState.Indeterminate And CheckBox3.CheckState = CheckState.Checked And CheckBox2.CheckState = CheckState.Checked And CheckBox4.CheckState = CheckState.Unchecked Then
 
             hakuvalikko = 3
 
         End If
 
-        If CheckBox1.CheckState = 2 And CheckBox3.CheckState = 1 And CheckBox2.CheckState = 1 And CheckBox4.CheckState = 1 Then
+        If CheckBox1.CheckState = CheckState.Indeterminate And CheckBox3.CheckState = CheckState.Checked And CheckBox2.CheckState = CheckState.Checked And CheckBox4.CheckState = CheckState.Checked Then
 
             hakuvalikko = 4
 
         End If
 
         ' CheckBox5 overrides whatever mode the boxes above chose.
-        If CheckBox5.CheckState = 1 Then
+        If CheckBox5.CheckState = CheckState.Checked Then
 
             hakuvalikko = 5
 
@@ -123,7 +123,7 @@ Partial Public Class Form1
         ' An empty search word would make every window Mid(..., k, 0) equal the empty Apu, so
         ' every record would match. This jump skips the search unless CheckBox5 asks for the
         ' filled-entry list.
-        If (Apu = "" And CheckBox5.CheckState = 0) Then
+        If (Apu = "" And CheckBox5.CheckState = CheckState.Unchecked) Then
 
             GoTo hekataan
 
