@@ -110,7 +110,7 @@ Public Class Eurolas
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If Not IsNumeric(TextBox1.Text) Then
-            MsgBox("Kirjoita muunnettava määrä numeroina.", 0, "Virhe")
+            MsgBox("Kirjoita muunnettava määrä numeroina.", MsgBoxStyle.OkOnly, "Virhe")
             Exit Sub
         End If
         Label3.Text = Format(CDbl(TextBox1.Text) / Kurssi, "0.00") & " euroa"
@@ -118,7 +118,7 @@ Public Class Eurolas
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If Not IsNumeric(TextBox1.Text) Then
-            MsgBox("Kirjoita muunnettava määrä numeroina.", 0, "Virhe")
+            MsgBox("Kirjoita muunnettava määrä numeroina.", MsgBoxStyle.OkOnly, "Virhe")
             Exit Sub
         End If
         Label3.Text = Format(CDbl(TextBox1.Text) * Kurssi, "0.00") & " mk"

@@ -29,7 +29,7 @@ l3:
         'Tuli virhe, kuva ei löytynyt kyseisestä kansiosta. Tarkista että polku on kirjoitettu oikein linkkiriville.
         PictureBox1.Visible = False
         TextBox5.Visible = True
-        MsgBox("Kuvaa ei löytynyt tästä kansiosta, tarkista että polku on kirjoitettu oikein linkkiriville.", 0, "Virhe")
+        MsgBox("Kuvaa ei löytynyt tästä kansiosta, tarkista että polku on kirjoitettu oikein linkkiriville.", MsgBoxStyle.OkOnly, "Virhe")
         GoTo l7
 
 l2:     ' Läpi mennään tänne jos tiedostpääte on Word tai Excel
@@ -43,7 +43,7 @@ l4:
         System.Diagnostics.Process.Start(LinkLabel1.Text)
         GoTo l6
 l5:
-        MsgBox("Tämä linkki ei ole kelvollinen. Tarkista, että tiedostoa ei ole siirretty toiseen paikkaan ja tarkista, että tiedosto kuuluu linkkirivillä sallittaviin tiedostoihin (mm. jpg, gif, bmp, wmf, png, doc, xls, mp3, wma, wav ja kaikki nettiosoitteet)", 0, "Virhe")
+        MsgBox("Tämä linkki ei ole kelvollinen. Tarkista, että tiedostoa ei ole siirretty toiseen paikkaan ja tarkista, että tiedosto kuuluu linkkirivillä sallittaviin tiedostoihin (mm. jpg, gif, bmp, wmf, png, doc, xls, mp3, wma, wav ja kaikki nettiosoitteet)", MsgBoxStyle.OkOnly, "Virhe")
 l7:
 
         LinkLabel1.Text = TextBox2.Text
@@ -281,8 +281,8 @@ l3:
 
             ' Prints the link first, then TextBox1, TextBox3, TextBox4 and the notes, each on its
             ' own line with CR LF.
-            RichTextBox1.Text = TextBox2.Text & Chr(13) & Chr(10) & TextBox1.Text & Chr(13) & Chr(10) & TextBox3.Text & Chr(13) & Chr(10) & _
-                TextBox4.Text & Chr(13) & Chr(10) & TextBox5.Text & Chr(13) & Chr(10) & Label16.Text & Chr(13) & Chr(10) & Label17.Text
+            RichTextBox1.Text = TextBox2.Text & vbCrLf & TextBox1.Text & vbCrLf & TextBox3.Text & vbCrLf & _
+                TextBox4.Text & vbCrLf & TextBox5.Text & vbCrLf & Label16.Text & vbCrLf & Label17.Text
             StringToPrint = RichTextBox1.Text
 
             PrintDialog1.Document = PrintDocument1
@@ -315,7 +315,7 @@ l3:
         Button22.Visible = False
         Exit Sub
 Mikään:
-        MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", 0, "Tietokenttävirhe")
+        MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", MsgBoxStyle.OkOnly, "Tietokenttävirhe")
         TextBox1.Focus()
 
     End Sub
@@ -336,7 +336,7 @@ Mikään:
         Button22.Visible = False
         Exit Sub
 Mikään:
-        MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", 0, "Tietokenttävirhe")
+        MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", MsgBoxStyle.OkOnly, "Tietokenttävirhe")
         TextBox1.Focus()
 
     End Sub
@@ -359,7 +359,7 @@ Mikään:
         Button22.Visible = False
         Exit Sub
 Mikään:
-        MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", 0, "Tietokenttävirhe")
+        MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", MsgBoxStyle.OkOnly, "Tietokenttävirhe")
         TextBox1.Focus()
 
     End Sub
@@ -380,7 +380,7 @@ Mikään:
         Button22.Visible = False
         Exit Sub
 Mikään:
-        MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", 0, "Tietokenttävirhe")
+        MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", MsgBoxStyle.OkOnly, "Tietokenttävirhe")
         TextBox1.Focus()
 
     End Sub
@@ -453,7 +453,7 @@ Mikään:
         tallvarmistus5 = 1
         Exit Sub
 Mikään:
-        MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", 0, "Tietokenttävirhe")
+        MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", MsgBoxStyle.OkOnly, "Tietokenttävirhe")
         TextBox1.Focus()
 
     End Sub
@@ -466,12 +466,12 @@ Mikään:
         Dim ilmoitus As String
         Dim vastaus As Object
         ilmoitus = "Lisätään uusi asia"
-        ' Style 1 shows OK and Cancel; only OK adds a record.
-        vastaus = MsgBox(ilmoitus, 1, "Lisätään asia")
+        ' Only OK adds a record.
+        vastaus = MsgBox(ilmoitus, MsgBoxStyle.OkCancel, "Lisätään asia")
         If vastaus = MsgBoxResult.OK Then
             BindingContext(Asiat1, "Personal").AddNew()
             ' A new record's notes start with today's date and a line break.
-            TextBox5.Text = Today & " " & Chr(13) & Chr(10)
+            TextBox5.Text = Today & " " & vbCrLf
             TextBox1.Focus()
             ' Everything stays disabled until a save. Save itself is re-enabled by TextBox1_KeyUp
             ' once the first field has text.

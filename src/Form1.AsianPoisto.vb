@@ -71,7 +71,7 @@ Partial Public Class Form1
             End If
 
         Else
-            MsgBox("Tämä on tietokannan esimmäinen asia ja tätä asiaa ei voi poistaa. Kaikki muut tietokannan asiat ovat poistettavissa. Mutta voit tietenkin muuttaa tämän esimmäisen asian sisällön sellaiseksi kuin itse haluat.", 0, "Tietokannan ensimmäinen tietue")
+            MsgBox("Tämä on tietokannan esimmäinen asia ja tätä asiaa ei voi poistaa. Kaikki muut tietokannan asiat ovat poistettavissa. Mutta voit tietenkin muuttaa tämän esimmäisen asian sisällön sellaiseksi kuin itse haluat.", MsgBoxStyle.OkOnly, "Tietokannan ensimmäinen tietue")
         End If
 
     End Sub

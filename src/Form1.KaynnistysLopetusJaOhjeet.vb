@@ -100,7 +100,7 @@ Partial Public Class Form1
                 BindingContext(Asiat1, "Personal").EndCurrentEdit()
                 OleDbDataAdapter1.Update(Asiat1)
                 End
-ERR:            MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", 0, "Tietokenttävirhe")
+ERR:            MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", MsgBoxStyle.OkOnly, "Tietokenttävirhe")
                 TextBox1.Focus()
                 Exit Sub
             End If
@@ -317,7 +317,7 @@ alusta:
                 BindingContext(Asiat1, "Personal").EndCurrentEdit()
                 OleDbDataAdapter1.Update(Asiat1)
                 End
-ERR:            MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", 0, "Tietokenttävirhe")
+ERR:            MsgBox("Tätä tietokenttää (1. rivi) ei voi jättää tyhjäksi. Rivillä 1 tulee aina olla jokin tieto. KIRJOITA ARVO. Tai tämä hakusana on jo käytössä, muuta hakusanaasi hieman.", MsgBoxStyle.OkOnly, "Tietokenttävirhe")
                 TextBox1.Focus()
                 Exit Sub
             End If

@@ -193,7 +193,7 @@ L0:
 		kumpikuva = 1
 
 		Exit Sub
-L1:     MsgBox("Kuvan vaihtaminen ei onnistunut.", 0, "Virhe")
+L1:     MsgBox("Kuvan vaihtaminen ei onnistunut.", MsgBoxStyle.OkOnly, "Virhe")
 		TextBox6.Focus()
 
 		Exit Sub
@@ -212,19 +212,19 @@ L1:     MsgBox("Kuvan vaihtaminen ei onnistunut.", 0, "Virhe")
 ' Error numbers 71, 61 and 55 each get their own message and end the handler. Any other nonzero
 ' number gets the general message.
 L1:     If Err.Number = 71 Then
-			MsgBox("Kopiointi ei onnistunut, tarkista onko levyke paikallaan ja yritä uudelleen.", 64, "Levykevirhe")
+			MsgBox("Kopiointi ei onnistunut, tarkista onko levyke paikallaan ja yritä uudelleen.", MsgBoxStyle.Information, "Levykevirhe")
 		End If
 		If Err.Number = 71 Then Exit Sub
 		If Err.Number = 61 Then
-			MsgBox("Kopiointi ei onnistunut, tiedosto ei mahtunut levykkeelle.", 0, "Levyke täynnä")
+			MsgBox("Kopiointi ei onnistunut, tiedosto ei mahtunut levykkeelle.", MsgBoxStyle.OkOnly, "Levyke täynnä")
 		End If
 		If Err.Number = 61 Then Exit Sub
 		If Err.Number = 55 Then
-			MsgBox("Kopiointi ei onnistunut, tiedosto ei mahtunut levykkeelle tai jokin muu virhe esti kopioinnin. Koeta tehdä kopio johonkin muuhun asemaan tai tee kopio resurssien hallinnalla. Kopioitava tiedosto on nimeltään xxti1.mdb ja se sijaitsee kansiossa c:\Per-Mem1.", 0, "Kopiointivirhe")
+			MsgBox("Kopiointi ei onnistunut, tiedosto ei mahtunut levykkeelle tai jokin muu virhe esti kopioinnin. Koeta tehdä kopio johonkin muuhun asemaan tai tee kopio resurssien hallinnalla. Kopioitava tiedosto on nimeltään xxti1.mdb ja se sijaitsee kansiossa c:\Per-Mem1.", MsgBoxStyle.OkOnly, "Kopiointivirhe")
 		End If
 		If Err.Number = 55 Then Exit Sub
-		If Err.Number <> 0 Then MsgBox("Kopiointi ei onnistunut, Koeta tehdä kopio johonkin muuhun asemaan tai tee kopio resurssien hallinnalla. Kopioitava tiedosto on nimeltään xxti1.mdb ja se sijaitsee kansiossa c:\Per-Mem1.", 0, "Kopiointivirhe")
-		If Err.Number = 0 Then MsgBox("Varmuuskopio on tehty, ole hyvä.", 0, "Kopiointi a-asemaan")
+		If Err.Number <> 0 Then MsgBox("Kopiointi ei onnistunut, Koeta tehdä kopio johonkin muuhun asemaan tai tee kopio resurssien hallinnalla. Kopioitava tiedosto on nimeltään xxti1.mdb ja se sijaitsee kansiossa c:\Per-Mem1.", MsgBoxStyle.OkOnly, "Kopiointivirhe")
+		If Err.Number = 0 Then MsgBox("Varmuuskopio on tehty, ole hyvä.", MsgBoxStyle.OkOnly, "Kopiointi a-asemaan")
 	End Sub
 
 	Private Sub MenuItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
@@ -235,31 +235,29 @@ L1:     If Err.Number = 71 Then
 		' Same handling as MenuItem1_Click, with d: as the target.
 		FileCopy("c:\per-mem1\xxti1.mdb", "d:\xxti1.mdb")
 L1:     If Err.Number = 71 Then
-			MsgBox("Kopiointi ei onnistunut, tarkista onko levyke paikallaan ja yritä uudelleen.", 64, "Levykevirhe")
+			MsgBox("Kopiointi ei onnistunut, tarkista onko levyke paikallaan ja yritä uudelleen.", MsgBoxStyle.Information, "Levykevirhe")
 		End If
 		If Err.Number = 71 Then Exit Sub
 		If Err.Number = 61 Then
-			MsgBox("Kopiointi ei onnistunut, tiedosto ei mahtunut levykkeelle.", 0, "Levyke täynnä")
+			MsgBox("Kopiointi ei onnistunut, tiedosto ei mahtunut levykkeelle.", MsgBoxStyle.OkOnly, "Levyke täynnä")
 		End If
 		If Err.Number = 61 Then Exit Sub
 		If Err.Number = 55 Then
-			MsgBox("Kopiointi ei onnistunut, koneesi ei tunnistanut d-asemaa, joudut käyttämään erillistä poltto-ohjelmaa tai jokin muu virhe esti kopioinnin. Koeta tehdä kopio johonkin muuhun asemaan tai tee kopio jollain poltto-ohjelmalla tai resurssien hallinnalla. Kopioitava tiedosto on nimeltään xxti1.mdb ja se sijaitsee kansiossa c:\Per-Mem1.", 0, "Kopiointivirhe")
+			MsgBox("Kopiointi ei onnistunut, koneesi ei tunnistanut d-asemaa, joudut käyttämään erillistä poltto-ohjelmaa tai jokin muu virhe esti kopioinnin. Koeta tehdä kopio johonkin muuhun asemaan tai tee kopio jollain poltto-ohjelmalla tai resurssien hallinnalla. Kopioitava tiedosto on nimeltään xxti1.mdb ja se sijaitsee kansiossa c:\Per-Mem1.", MsgBoxStyle.OkOnly, "Kopiointivirhe")
 		End If
 		If Err.Number = 55 Then Exit Sub
-		If Err.Number <> 0 Then MsgBox("Kopiointi ei onnistunut, Koeta tehdä kopio johonkin muuhun asemaan tai tee kopio resurssien hallinnalla tai jos tämä on cd-asema, tee kopio poltto-ohjelmalla. Kopioitava tiedosto on nimeltään xxti1.mdb ja se sijaitsee kansiossa c:\Per-Mem1", 0, "Kopiointivirhe")
-		If Err.Number = 0 Then MsgBox("Varmuuskopio on tehty, ole hyvä.", 0, "Kopiointi d-asemaan")
+		If Err.Number <> 0 Then MsgBox("Kopiointi ei onnistunut, Koeta tehdä kopio johonkin muuhun asemaan tai tee kopio resurssien hallinnalla tai jos tämä on cd-asema, tee kopio poltto-ohjelmalla. Kopioitava tiedosto on nimeltään xxti1.mdb ja se sijaitsee kansiossa c:\Per-Mem1", MsgBoxStyle.OkOnly, "Kopiointivirhe")
+		If Err.Number = 0 Then MsgBox("Varmuuskopio on tehty, ole hyvä.", MsgBoxStyle.OkOnly, "Kopiointi d-asemaan")
 	End Sub
 
 	Private Sub MenuItem2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
 		' varmistusta lähes samankaltaisella koodilla, jolla uuden asian palautus varmistettiin. Koodi kokeiltu, 20/4/2004 palautui entinen 407 asiaa,
 		' vaikka varmennus oli tehty yhdellä asialla vähemmän ja tulosteessa sekä asioiden palautuksen jälkeen oli 408 asiaa.
-		Dim toiminto, vastaus As String ' 8.5.2014
-		Dim vastaus2 As Double
+		Dim toiminto As String ' 8.5.2014
+		Dim vastaus As MsgBoxResult
 		toiminto = "Varmuuskopio tehdään c-asemaan kansioon c:\per-mem1 nimellä xxti1.var (samalla edellisestä varmuuskopiosta tehdään xxti1.van). Jos joudut ottamaan tämän varmuuskopion käyttöösi, muuta tämän tiedoston nimeksi xxti1.mdb. Muutoksen voit tehdä mm. resurssien hallinassa."
 		vastaus = MsgBox(toiminto, MsgBoxStyle.OKCancel, "Asioiden varmuuskopiointi C-asemaan")
-		vastaus2 = vastaus
-		' MsgBoxResult.Cancel is 2, and the String-to-Double round trip keeps that number.
-		If vastaus2 = 2 Then ' 8.5.2014
+		If vastaus = MsgBoxResult.Cancel Then ' 8.5.2014
 			Exit Sub
 		End If
 
@@ -278,14 +276,14 @@ L0:
 
 L1:
 		If Err.Number = 71 Then
-			MsgBox("Kopiointi ei onnistunut, tarkista onko levyke paikallaan.", 0, "Levykevirhe")
+			MsgBox("Kopiointi ei onnistunut, tarkista onko levyke paikallaan.", MsgBoxStyle.OkOnly, "Levykevirhe")
 		End If
 		If Err.Number = 61 Then
-			MsgBox("Kopiointi ei onnistunut, tiedosto ei mahtunut levykkeelle.", 0, "Levyke täynnä")
+			MsgBox("Kopiointi ei onnistunut, tiedosto ei mahtunut levykkeelle.", MsgBoxStyle.OkOnly, "Levyke täynnä")
 		End If
-		If Err.Number <> 0 Then MsgBox("Kopiointi ei onnistunut. Joudut tekemään varmuuskopion esim. resurssien hallinnalla tai jos tämä on CD-asema, niin sen omalla poltto-ohjelmalla. Kopioitava tiedosto on nimeltään xxti1.mdb ja se sijaitsee kansiossa c:\Per-Mem1. ", 0, "Kopiointivirhe")
+		If Err.Number <> 0 Then MsgBox("Kopiointi ei onnistunut. Joudut tekemään varmuuskopion esim. resurssien hallinnalla tai jos tämä on CD-asema, niin sen omalla poltto-ohjelmalla. Kopioitava tiedosto on nimeltään xxti1.mdb ja se sijaitsee kansiossa c:\Per-Mem1. ", MsgBoxStyle.OkOnly, "Kopiointivirhe")
 L2:
-		If Err.Number = 0 Then MsgBox("Varmuuskopio tehty, ole hyvä.", 0, "Asioiden varmuuskopiointi c-asemaan")
+		If Err.Number = 0 Then MsgBox("Varmuuskopio tehty, ole hyvä.", MsgBoxStyle.OkOnly, "Asioiden varmuuskopiointi c-asemaan")
 	End Sub
 
 

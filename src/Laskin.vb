@@ -125,7 +125,7 @@ Public Class Laskin
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, Button2.Click, Button3.Click, Button4.Click
         Dim a, b As Double
         If Not IsNumeric(TextBox1.Text) Or Not IsNumeric(TextBox2.Text) Then
-            MsgBox("Kirjoita molemmat luvut numeroina.", 0, "Virhe")
+            MsgBox("Kirjoita molemmat luvut numeroina.", MsgBoxStyle.OkOnly, "Virhe")
             Exit Sub
         End If
         a = CDbl(TextBox1.Text)
@@ -139,7 +139,7 @@ Public Class Laskin
                 Label2.Text = CStr(a * b)
             Case "/"
                 If b = 0 Then
-                    MsgBox("Nollalla ei voi jakaa.", 0, "Virhe")
+                    MsgBox("Nollalla ei voi jakaa.", MsgBoxStyle.OkOnly, "Virhe")
                     Exit Sub
                 End If
                 Label2.Text = CStr(a / b)
