@@ -386,7 +386,7 @@ Mikään:
     End Sub
 
     Private Sub ButTallenna_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButTallenna.Click
-        Dim lprojekti As Integer
+        Dim onlinkki As Integer
         ButTallenna.TabIndex = 3
         Dim sd As Integer = BindingContext(Asiat1, "Personal").Position
         TextBox5.Visible = True
@@ -395,12 +395,12 @@ Mikään:
         ListBox3.Items.Clear()
         ' The notes field is never stored empty; a single space stands for no text.
         If TextBox5.Text = "" Then TextBox5.Text = " "
-        If TextBox2.Text <> "" And TextBox2.Text <> " " Then lprojekti = 1
+        If TextBox2.Text <> "" And TextBox2.Text <> " " Then onlinkki = 1
         Dim pituus1 As Integer
         pituus1 = Len(TextBox2.Text)
         pituus1 = pituus1 - 1
         'Tyhjät välit pois
-        If lprojekti = 1 And (Strings.Left(TextBox2.Text, 1) = " ") Then
+        If onlinkki = 1 And (Strings.Left(TextBox2.Text, 1) = " ") Then
             ' Drops only one leading character, for example "  x" becomes " x". pituus1 is the
             ' length minus one.
             TextBox2.Text = Strings.Right(TextBox2.Text, pituus1)

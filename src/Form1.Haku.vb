@@ -8,21 +8,22 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ButEtsi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButEtsi.Click
 
-        Dim i, k, hakukohta, hakusanankoko, iii As Integer
+        Dim i, k, hakukohta, hakusanankoko, nimenpituus As Integer
         Dim hakusana As String
         Dim paikkalask, kierrostenmaara, nro As Integer
         Dim paikkalask2 As Short
         Dim VaraJaettuMaara, VaraJaettuMaara2, VaraJaettuMaara3 As Integer
         Dim tulos, hakusanastring As String
         Dim etsitään, etsitään2 As String
-        Dim siirriponuanrot, ninro As String
-        Dim lisapituus, Paikallaoloindex, etsimpi As Integer
+        Dim vaihtonimi, vaihtonro As String
+        Dim lisapituus, rivi3pituus, rivi2pituus As Integer
         Dim uusikohta As Short
-        Dim Hakukohdanpituus, toistopaikka As String
+        Dim Hakukohdanpituus As Integer
+        Dim toistopaikka As String
         Dim tyhjenna As String
         Dim paikkalask5 As Integer
         Dim ikkuna As Integer
-        Dim ModiRivinro, totta As Integer
+        Dim totta As Integer
         Dim hakuvalikko As Integer
 
         Dim tekstinsina As BindingManagerBase
@@ -36,8 +37,7 @@ Partial Public Class Form1
         ' and never passes the count.
         ProgressBar1.Minimum = 1
 
-        ModiRivinro = Me.BindingContext(Asiat1, "Personal").Count
-        ProgressBar1.Maximum = ModiRivinro
+        ProgressBar1.Maximum = Me.BindingContext(Asiat1, "Personal").Count
         ProgressBar1.Value = 1
 
         'Sivun kuvateksti
@@ -333,9 +333,9 @@ Onsiella:
 
                     etsitään = TextBox3.Text
 
-                    etsimpi = Len(etsitään)
+                    rivi2pituus = Len(etsitään)
 
-                    For k = 1 To etsimpi
+                    For k = 1 To rivi2pituus
 
                         'Merkitkää mitä etiemme DEBUG
 
@@ -453,9 +453,9 @@ Onsiella:
 
                     etsitään = TextBox3.Text
 
-                    etsimpi = Len(etsitään)
+                    rivi2pituus = Len(etsitään)
 
-                    For k = 1 To etsimpi
+                    For k = 1 To rivi2pituus
 
                         'Merkitkää mitä etiemme DEBUG
 
@@ -494,9 +494,9 @@ Onsiella:
 
                     etsitään2 = TextBox4.Text
 
-                    Paikallaoloindex = Len(etsitään2)
+                    rivi3pituus = Len(etsitään2)
 
-                    For k = 1 To Paikallaoloindex
+                    For k = 1 To rivi3pituus
 
                         'Merkitkää mitä etiemme DEBUG
 
@@ -610,9 +610,9 @@ Onsiella:
 
                     etsitään = TextBox3.Text
 
-                    etsimpi = Len(etsitään)
+                    rivi2pituus = Len(etsitään)
 
-                    For k = 1 To etsimpi
+                    For k = 1 To rivi2pituus
 
                         'Merkitkää mitä etiemme DEBUG
 
@@ -649,9 +649,9 @@ Onsiella:
 
                     etsitään2 = TextBox4.Text
 
-                    Paikallaoloindex = Len(etsitään2)
+                    rivi3pituus = Len(etsitään2)
 
-                    For k = 1 To Paikallaoloindex
+                    For k = 1 To rivi3pituus
 
                         'Merkitkää mitä etiemme DEBUG
 
@@ -818,12 +818,12 @@ Onsiella:
 
                                 ' Name and position are swapped together, so each position stays
                                 ' with its name.
-                                siirriponuanrot = kohtabox2(0, uusikohta)
-                                ninro = kohtabox2(1, uusikohta)
+                                vaihtonimi = kohtabox2(0, uusikohta)
+                                vaihtonro = kohtabox2(1, uusikohta)
                                 kohtabox2(0, uusikohta) = kohtabox2(0, uusikohta + paikkalask2)
                                 kohtabox2(1, uusikohta) = kohtabox2(1, uusikohta + paikkalask2)
-                                kohtabox2(0, uusikohta + paikkalask2) = siirriponuanrot
-                                kohtabox2(1, uusikohta + paikkalask2) = ninro
+                                kohtabox2(0, uusikohta + paikkalask2) = vaihtonimi
+                                kohtabox2(1, uusikohta + paikkalask2) = vaihtonro
                             Next uusikohta
                         Next hakukohta
                         paikkalask2 = paikkalask2 \ 2
@@ -867,11 +867,11 @@ Onsiella:
 
                             tyhjenna = TextBox1.Text
 
-                            iii = Len(tyhjenna)
+                            nimenpituus = Len(tyhjenna)
 
                             ProgressBar1.Value = i
 
-                            For k = 1 To iii
+                            For k = 1 To nimenpituus
 
                                 'Merkitkää mitä etiemme DEBUG
 
@@ -905,8 +905,6 @@ Onsiella:
 
                                 toistopaikka = TextBox2.Text
 
-                                ' Hakukohdanpituus is a String. The length is stored as text and
-                                ' converted back to a number in the For bound below.
                                 Hakukohdanpituus = Len(toistopaikka)
 
                                 For k = 1 To Hakukohdanpituus
@@ -968,12 +966,12 @@ Onsiella:
                                     Exit For
                                 End If
 
-                                siirriponuanrot = kohtabox2(0, uusikohta)
-                                ninro = kohtabox2(1, uusikohta)
+                                vaihtonimi = kohtabox2(0, uusikohta)
+                                vaihtonro = kohtabox2(1, uusikohta)
                                 kohtabox2(0, uusikohta) = kohtabox2(0, uusikohta + paikkalask2)
                                 kohtabox2(1, uusikohta) = kohtabox2(1, uusikohta + paikkalask2)
-                                kohtabox2(0, uusikohta + paikkalask2) = siirriponuanrot
-                                kohtabox2(1, uusikohta + paikkalask2) = ninro
+                                kohtabox2(0, uusikohta + paikkalask2) = vaihtonimi
+                                kohtabox2(1, uusikohta + paikkalask2) = vaihtonro
                             Next uusikohta
                         Next hakukohta
                         paikkalask2 = paikkalask2 \ 2

@@ -52,7 +52,7 @@ Partial Public Class Form1
     ''' ButLopeta_Click repeats this logic, so keep the two in step.
     ''' </summary>
     Private Sub MenuItem9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
-        Dim pituus As Int16
+        Dim onlinkki As Int16
         If tallvarmistus1 > 1 Or _
         tallvarmistus2 > 1 Or _
         tallvarmistus3 > 1 Or _
@@ -75,12 +75,12 @@ Partial Public Class Form1
                     TextBox5.Text = " "
                 End If
                 If TextBox2.Text <> "" And TextBox2.Text <> " " Then
-                    pituus = 1
+                    onlinkki = 1
                 End If
                 Dim pit As Int16
                 pit = Len(TextBox2.Text)
                 pit = pit - 1
-                If pituus = 1 And Strings.Left(TextBox2.Text, 1) = " " Then
+                If onlinkki = 1 And Strings.Left(TextBox2.Text, 1) = " " Then
                     TextBox2.Text = Strings.Right(TextBox2.Text, pit)
                 End If
                 If TextBox2.Text = "" Then
@@ -279,7 +279,7 @@ alusta:
     End Sub
 
     Private Sub ButLopeta_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButLopeta.Click
-        Dim pituus As Int16
+        Dim onlinkki As Int16
         If tallvarmistus1 > 1 Or _
         tallvarmistus2 > 1 Or _
         tallvarmistus3 > 1 Or _
@@ -298,12 +298,12 @@ alusta:
                     TextBox5.Text = " "
                 End If
                 If TextBox2.Text <> "" And TextBox2.Text <> " " Then
-                    pituus = 1
+                    onlinkki = 1
                 End If
                 Dim pit As Int16
                 pit = Len(TextBox2.Text)
                 pit = pit - 1
-                If pituus = 1 And Strings.Left(TextBox2.Text, 1) = " " Then
+                If onlinkki = 1 And Strings.Left(TextBox2.Text, 1) = " " Then
                     TextBox2.Text = Strings.Right(TextBox2.Text, pit)
                 End If
                 If TextBox2.Text = "" Then

@@ -25,14 +25,11 @@ Partial Public Class Form1
 		ProgressBar1.Minimum = 1
 		Dim s, i As Object
 		Dim paikka9 As Integer
-		Dim kohtamaara5 As Integer
 		Dim tod As String
 		Dim tod2 As String
-		kohtamaara5 = BindingContext(Asiat1, "Personal").Count
-		ProgressBar1.Maximum = kohtamaara5
+		ProgressBar1.Maximum = BindingContext(Asiat1, "Personal").Count
 		ProgressBar1.Value = 1
 		maara = 0
-		Dim maara3 As Short
 		TextBox5.Visible = True
 		Alkukuvate.Visible = False
 		PictureBox1.Visible = False
@@ -57,7 +54,7 @@ Partial Public Class Form1
 		' position. ListBox3_SelectedIndexChanged maps a picked text back to a position through
 		' it, so the two rows must always be swapped together.
 		ReDim kohtabox3(1, 0)
-		Dim kohtabox1 As Short
+		Dim vali As Short
 		For s = 1 To maara4
 			Dim h As System.Windows.Forms.BindingManagerBase
 			paikkabox3 = paikkabox3 + 1
@@ -73,29 +70,24 @@ Partial Public Class Form1
 		' maara now equals the last filled index. Example: 5 items fill entries 0..4 and give
 		' maara = 4, so the sort gaps are 2, then 1.
 		maara = maara - 1
-		kohtabox1 = (maara + 1) \ 2
+		vali = (maara + 1) \ 2
 		' Shell sort over entries 0..maara, all of which are added to ListBox3.
-		Do While kohtabox1 > 0
-			For i = kohtabox1 To maara
-				maara3 = i - kohtabox1
-				Dim maara6 As Short
-				maara6 = i - kohtabox1
-				' This local Short hides the class array kohtabox2 that the ListBox1 and ListBox2
-				' handlers use.
-				Dim kohtabox2 As Short
-				For kohtabox2 = maara6 To 0 Step -kohtabox1
+		Do While vali > 0
+			For i = vali To maara
+				Dim uusikohta As Short
+				For uusikohta = i - vali To 0 Step -vali
 					' Stop once this pair is in order, because the earlier entries at this gap are
 					' already sorted.
-					If kohtabox3(0, kohtabox2) <= kohtabox3(0, kohtabox2 + kohtabox1) Then Exit For
-					tod = kohtabox3(0, kohtabox2)
-					tod2 = kohtabox3(1, kohtabox2)
-					kohtabox3(0, kohtabox2) = kohtabox3(0, kohtabox2 + kohtabox1)
-					kohtabox3(1, kohtabox2) = kohtabox3(1, kohtabox2 + kohtabox1)
-					kohtabox3(0, kohtabox2 + kohtabox1) = tod
-					kohtabox3(1, kohtabox2 + kohtabox1) = tod2
+					If kohtabox3(0, uusikohta) <= kohtabox3(0, uusikohta + vali) Then Exit For
+					tod = kohtabox3(0, uusikohta)
+					tod2 = kohtabox3(1, uusikohta)
+					kohtabox3(0, uusikohta) = kohtabox3(0, uusikohta + vali)
+					kohtabox3(1, uusikohta) = kohtabox3(1, uusikohta + vali)
+					kohtabox3(0, uusikohta + vali) = tod
+					kohtabox3(1, uusikohta + vali) = tod2
 				Next
 			Next
-			kohtabox1 = kohtabox1 \ 2
+			vali = vali \ 2
 		Loop
 		For maara_x = 0 To maara
 			ListBox3.Items.Add(kohtabox3(0, maara_x))
