@@ -111,7 +111,7 @@ l6:
 
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
+    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged, CheckBox1.CheckStateChanged
 
         ' Any change sets it back, so CheckBox1 always stays indeterminate.
         CheckBox1.CheckState = CheckState.Indeterminate

@@ -118,6 +118,13 @@ Public Class PaaikkunaTesti
         Dim f As Form1 = Avaa()
         f.CheckBox1.Checked = False
         Assert.Equal(CheckState.Indeterminate, f.CheckBox1.CheckState)
+        Dim v As New Vastaaja("OK")
+        Tapahtuma(f.CheckBox1, "OnClick", EventArgs.Empty)
+        Assert.Equal(CheckState.Indeterminate, f.CheckBox1.CheckState)
+        f.TextBox6.Text = "tulo"
+        f.ButEtsi.PerformClick()
+        v.Lopeta()
+        Assert.Equal(New Object() {"Tervetuloa"}, f.ListBox2.Items.Cast(Of Object).ToArray())
         f.CheckBox2.Checked = True
         Assert.True(f.CheckBox3.Checked)
         f.CheckBox4.Checked = True
